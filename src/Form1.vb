@@ -923,7 +923,7 @@ Public Class Form1
     ' Runs on every move and sets Copy, replacing whatever effect DragEnter chose.
     e.Effect = DragDropEffects.Copy
     Dim Clientpoint As System.Drawing.Point
-    Dim target As TreeView = (CType(sender, TreeView))
+    Dim target As System.Windows.Forms.TreeView = (CType(sender, System.Windows.Forms.TreeView))
     Clientpoint = target.PointToClient(New Point(e.X, e.Y))
     DropNode = treeFiles.GetNodeAt(Clientpoint)
     treeFiles.SelectedNode = DropNode
