@@ -565,7 +565,7 @@ Public Class Form1
     Return szó
   End Function
   Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
-    My.Computer.FileSystem.DeleteFile(fn, Microsoft.VisualBasic.FileIO.UIOption.AllDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin)
+    Microsoft.VisualBasic.FileIO.FileSystem.DeleteFile(fn, Microsoft.VisualBasic.FileIO.UIOption.AllDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin)
     ' Takes the last segment of the folder path, so Inform reselects this folder after the
     ' rebuild.
     Mn = Microsoft.VisualBasic.Right(mappa, (mappa.Length - (mappa.LastIndexOf("\") + 1)))
