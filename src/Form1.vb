@@ -653,7 +653,7 @@ Public Class Form1
       For i As Integer = 0 To files.Count - 1
         dbFile = files(i)
         ff = dbFile
-        dbFile = Microsoft.VisualBasic.Right(dbFile, (dbFile.Length - (dbFile.LastIndexOf("\") + 1)))
+        dbFile = IO.Path.GetFileName(dbFile)
         ' Case-insensitive substring test on the bare name. An empty search text matches every
         ' file, since InStr returns 1 for an empty search string.
         If InStr(dbFile, keresett, CompareMethod.Text) <> 0 Then
