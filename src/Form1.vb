@@ -893,7 +893,7 @@ Public Class Form1
       My.Computer.FileSystem.MoveDirectory(sfil, dfil, True)
 
 
-      treeFiles.Nodes.Remove(DragNode)
+      DragNode.Remove()
       treeFiles.SelectedNode.Expand()
       IsDraging = False
 
