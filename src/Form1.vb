@@ -704,7 +704,7 @@ Public Class Form1
         Br = False
       End If
     Next
-    Br = False
+    Br = False : start = 0
     Dim SOR_1 As String = ""
     Dim R As Boolean = False
     For Valtoz As Integer = 1 To Szöveg.Length
