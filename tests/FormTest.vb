@@ -7,7 +7,7 @@ Public MustInherit Class FormTest
   Protected Shared ReadOnly Dir As String = Application.StartupPath
   Protected Const Port As Integer = 8731
   Protected f As Form1
-  ''' <summary>The text of each dialog answered so far.</summary>
+  ''' <summary>The text of each dialog that opened so far.</summary>
   Protected Said As New List(Of String)
   Private ReadOnly replies As New Queue(Of Action(Of Form))
   Private WithEvents dialogTimer As New Timer With {.Interval = 50}
@@ -21,6 +21,7 @@ Public MustInherit Class FormTest
 
   <SetUp> Public Sub FreshFolder()
     Said.Clear()
+    dialogTimer.Start()
     For Each folder As String In {"Data", "C:"}
       If Directory.Exists(Path.Combine(Dir, folder)) Then Directory.Delete(Path.Combine(Dir, folder), True)
     Next
@@ -116,7 +117,6 @@ Public MustInherit Class FormTest
 
   Protected Sub Answer(ByVal reply As Action(Of Form))
     replies.Enqueue(reply)
-    dialogTimer.Start()
   End Sub
 
   ''' <summary>Types text in the dialog's box and clicks its OK button (InputBox).</summary>
@@ -145,12 +145,12 @@ Public MustInherit Class FormTest
 
   Private Sub dialogTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles dialogTimer.Tick
     For Each d As Form In Application.OpenForms
-      If d.Modal AndAlso d IsNot answered AndAlso replies.Count > 0 Then
+      If d.Modal AndAlso d IsNot answered Then
         answered = d
         Dim text As Reflection.FieldInfo = d.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
         Said.Add(If(text Is Nothing, d.Text, CStr(text.GetValue(d))))
-        replies.Dequeue()(d)
-        If replies.Count = 0 Then dialogTimer.Stop()
+        ' A dialog that the test does not expect is closed, so the test goes on and fails.
+        If replies.Count > 0 Then replies.Dequeue()(d) Else d.Close()
         Exit Sub
       End If
     Next
