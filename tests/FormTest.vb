@@ -49,13 +49,13 @@ Public MustInherit Class FormTest
     End Using
   End Sub
 
-  Protected Function Start() As Form1
+  ''' <summary>Shows Form1's default instance, the one that My.MyApplication makes the main form.</summary>
+  Protected Sub Start()
     Directory.SetCurrentDirectory(Dir)
-    f = New Form1
+    f = My.Forms.Form1
     f.Show()
     Application.DoEvents()
-    Return f
-  End Function
+  End Sub
 
   ''' <summary>Starts Form1 with the update server stand-in serving the number.</summary>
   Protected Function NoticeShown(ByVal online As Integer) As Boolean
