@@ -26,8 +26,7 @@ Public Class JobTests
     CollectionAssert.AreEqual({"x.rtf"}, Files())
     Open("Data\A", "x.rtf")
     Assert.AreEqual("a = 1 ' one" & vbLf & "REM two", Shown())
-    f.RTB1.Select(6, 5)
-    Assert.AreEqual(Color.Green.ToArgb(), f.RTB1.SelectionColor.ToArgb())
+    Assert.AreEqual(Color.Green.ToArgb(), ColorAt(6, 5).ToArgb())
   End Sub
 
   <Test> Public Sub NewFolder_IsMadeUnderTheSelectedOneAndSelected()
