@@ -498,6 +498,7 @@ Public Class Form1
     Dim Length As Integer = RTB1.TextLength
 
     Me.RTB1.Select(0, Length)
+    RTB1_SelectionChanged(RTB1, EventArgs.Empty)
   End Sub
 
   Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click

@@ -170,7 +170,6 @@ Public Class JobTests
     Start()
     f.RTB1.Text = "abc"
     f.btn_selectALL.PerformClick()
-    Raise(f.RTB1, "OnSelectionChanged", EventArgs.Empty)
     Assert.IsTrue(f.btnCopy.Enabled And f.mnuCut.Enabled)
     f.btnCut.PerformClick()
     Assert.AreEqual("", f.RTB1.Text)
