@@ -83,6 +83,9 @@ Public Class Form1
                               "Structure", "Sub", "SyncLock", "Then", "Throw", "To", "True", "TryCast", "Try", "TypeOf", "UInteger", "ULong", "UShort", "Using ", "When", "While", "Widening", "WithEvents", "With", _
                               "WriteOnly", "Xor"}
 
+    Dim strFile As String = Application.StartupPath & "\"
+    ' Relative tree paths such as Data\Sub are resolved against this directory by DirectoryInfo.
+    IO.Directory.SetCurrentDirectory(strFile)
     Feltöltés()
     mnuPluszMappa.Image = ImageList1.Images(2)
     mnuMinuszMappa.Image = ImageList1.Images(3)
@@ -97,9 +100,6 @@ Public Class Form1
     lstFiles_Click(0, e)
 
     treeFiles.AllowDrop = True
-    Dim strFile As String = Application.StartupPath & "\"
-    ' Relative tree paths such as Data\Sub are resolved against this directory by DirectoryInfo.
-    IO.Directory.SetCurrentDirectory(strFile)
     My.Computer.Network.DownloadFile( _
     "http://updates.example/dat/Code_ver.txt", _
     "C:\Code_ver.txt")
@@ -196,7 +196,9 @@ Public Class Form1
       Dim ff As String = Microsoft.VisualBasic.Right(fn, fn.Length - (fn.LastIndexOf("\Data\") + 1))
       Me.Text = ff
     End If
-    ' Outside search mode, fn was set by SelectedIndexChanged, which fires before Click.
+    ' Outside search mode, fn was set by SelectedIndexChanged, which fires before Click. Emptied
+    ' first, so a file that is not valid RTF leaves no other file's text to be saved under its name.
+    RTB1.Clear()
     RTB1.LoadFile(fn)
     ' Runs after every load, so a loaded file shows comments green with any "Rem " already changed
     ' to "REM ".
@@ -337,7 +339,7 @@ Public Class Form1
       RTB1.SelectionColor = FD1.Color
     Catch
       FD1.ShowColor = True
-      FD1.ShowDialog()
+      If FD1.ShowDialog() = DialogResult.Cancel Then Exit Sub
       RTB1.SelectionFont = New Font(FD1.Font.Name, FD1.Font.Size, FD1.Font.Style)
       RTB1.SelectionColor = FD1.Color
     End Try
@@ -375,6 +377,8 @@ Public Class Form1
     End If
   End Sub
   Private Sub btnBold_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBold.Click
+    ' SelectionFont is Nothing when the selection mixes fonts; the style buttons then change nothing.
+    If RTB1.SelectionFont Is Nothing Then Exit Sub
     If RTB1.SelectionFont.Bold Then
       ' And Not clears only this bit and keeps the other styles; the italic, underline and
       ' strikeout handlers work the same way.
@@ -387,6 +391,7 @@ Public Class Form1
   Private Sub btnItalic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnItalic.Click
 
 
+    If RTB1.SelectionFont Is Nothing Then Exit Sub
     If RTB1.SelectionFont.Italic Then
       RTB1.SelectionFont = New Font(RTB1.SelectionFont, RTB1.SelectionFont.Style And Not FontStyle.Italic)
     Else
@@ -396,6 +401,7 @@ Public Class Form1
   Private Sub btnUnderline_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUnderline.Click
 
 
+    If RTB1.SelectionFont Is Nothing Then Exit Sub
     If RTB1.SelectionFont.Underline Then
       RTB1.SelectionFont = New Font(RTB1.SelectionFont, RTB1.SelectionFont.Style And Not FontStyle.Underline)
     Else
@@ -404,6 +410,7 @@ Public Class Form1
   End Sub
   Private Sub btnStrikeout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStrike.Click
 
+    If RTB1.SelectionFont Is Nothing Then Exit Sub
     If RTB1.SelectionFont.Strikeout Then
       RTB1.SelectionFont = New Font(RTB1.SelectionFont, RTB1.SelectionFont.Style And Not FontStyle.Strikeout)
     Else
@@ -449,8 +456,8 @@ Public Class Form1
   End Sub
   Private Sub btnBehuzas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBehuzas.Click
     If RTB1.SelectionIndent > 0 Then
-      ' With bullets on, BulletIndent is 15, so indent 0 becomes 25 and 25 drops back to 10.
-      RTB1.SelectionIndent -= RTB1.BulletIndent
+      ' With bullets on, BulletIndent is 15, so indent 0 becomes 25, and any indent drops back to 0.
+      RTB1.SelectionIndent = 0
     Else
       RTB1.SelectionIndent = 10 + RTB1.BulletIndent
     End If
@@ -520,6 +527,7 @@ Public Class Form1
     Dim x As String = InputBox("Kérem az új fájl-nevet.", "Új fájl.", "")
     If x <> "" Then
       x = syntax(x)
+      If My.Computer.FileSystem.FileExists(Application.StartupPath & "\" & mappa & "\" & x & ".rtf") Then MsgBox("Már létezik ez a fájl!", MsgBoxStyle.Information, "Hiba!") : Exit Sub
       ' Takes the last segment of the folder path, e.g. "B" from Data\A\B, so Inform can reselect
       ' this folder.
       Mn = Microsoft.VisualBasic.Right(mappa, (mappa.Length - (mappa.LastIndexOf("\") + 1)))
@@ -576,10 +584,11 @@ Public Class Form1
   End Sub
   Private Sub btnRename_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRename.Click
     ' Needs a selected row, or SelectedItems(0) raises.
-    Dim uj As String = InputBox("Kérem az új fájl nevet: ", "Átnevezés.", lstFiles.SelectedItems(0).Text)
+    Dim uj As String = InputBox("Kérem az új fájl nevet: ", "Átnevezés.", IO.Path.GetFileNameWithoutExtension(lstFiles.SelectedItems(0).Text))
     If uj <> "" Then
       uj = syntax(uj) & ".rtf"
-      ' RenameFile takes a bare name, not a path.
+      ' RenameFile takes a bare name, not a path, and refuses one that the folder already holds.
+      If My.Computer.FileSystem.FileExists(Application.StartupPath & "\" & mappa & "\" & uj) Then MsgBox("Már létezik ez a fájl!", MsgBoxStyle.Information, "Hiba!") : Exit Sub
       My.Computer.FileSystem.RenameFile(fn, uj)
       lblInf.Text = "A fájl átnevezve!"
       Inform()

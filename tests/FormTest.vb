@@ -49,9 +49,12 @@ Public MustInherit Class FormTest
     End Using
   End Sub
 
-  ''' <summary>Shows Form1's default instance, the one that My.MyApplication makes the main form.</summary>
-  Protected Sub Start()
-    Directory.SetCurrentDirectory(Dir)
+  ''' <summary>
+  ''' Shows Form1's default instance, the one that My.MyApplication makes the main form, started
+  ''' from the program's folder or the one given.
+  ''' </summary>
+  Protected Sub Start(Optional ByVal from As String = Nothing)
+    Directory.SetCurrentDirectory(If(from, Dir))
     f = My.Forms.Form1
     f.Show()
     Application.DoEvents()

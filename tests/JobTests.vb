@@ -12,6 +12,9 @@ Public Class JobTests
     Assert.AreEqual("Sub", Node("Data\A").Nodes(0).Text)
     Assert.IsTrue(root.IsExpanded And Node("Data\A").IsExpanded)
     Assert.AreEqual(Color.FromArgb(0, 0, 0).ToArgb(), f.RTB1.BackColor.ToArgb())
+    f.Close()
+    Start(Path.Combine(Dir, "Data/B"))
+    Assert.AreEqual("Sub", Node("Data\A").Nodes(0).Text)
   End Sub
 
   <Test> Public Sub UpdateNotice_ShowsForm2ForAGreaterOnlineNumber()
@@ -20,6 +23,7 @@ Public Class JobTests
 
   <Test> Public Sub BrowseAndOpen_ListsTheFolderAndLoadsTheFileWithGreenComments()
     MakeFile("Data/A/x.rtf", "a = 1 ' one" & vbLf & "Rem two" & vbLf)
+    File.WriteAllText(Path.Combine(Dir, "Data/B/bad.rtf"), "{\rtf1 \'zz}")
     Start()
     f.treeFiles.SelectedNode = Node("Data\A")
     Assert.AreEqual("Data\A", f.Label1.Text)
@@ -27,6 +31,11 @@ Public Class JobTests
     Open("Data\A", "x.rtf")
     Assert.AreEqual("a = 1 ' one" & vbLf & "REM two", Shown())
     Assert.AreEqual(Color.Green.ToArgb(), ColorAt(6, 5).ToArgb())
+    Open("Data\B", "y.rtf")
+    f.RTB1.Text = "y edited"
+    Open("Data\B", "bad.rtf")
+    f.btnSave.PerformClick()
+    Assert.AreEqual("{\rtf1 \'zz}", File.ReadAllText(Path.Combine(Dir, "Data/B/bad.rtf")))
   End Sub
 
   <Test> Public Sub NewFolder_IsMadeUnderTheSelectedOneAndSelected()
@@ -81,6 +90,12 @@ Public Class JobTests
     Assert.AreEqual("A fájl létrehozva!", f.lblInf.Text)
     Assert.IsTrue(f.Panel1.Visible And f.Timer1.Enabled)
     Assert.AreEqual("a_b.rtf", f.lstFiles.SelectedItems(0).Text)
+    Typing("x")
+    Pressing("OK")
+    f.btnNew.PerformClick()
+    Assert.AreEqual("Már létezik ez a fájl!", Said(3))
+    Open("Data\A", "x.rtf")
+    Assert.AreEqual("x text", Shown())
   End Sub
 
   <Test> Public Sub Save_WritesTheEditorToTheSelectedFile()
@@ -105,6 +120,11 @@ Public Class JobTests
     Assert.IsTrue(File.Exists(Path.Combine(Dir, "Data/A/z_.rtf")))
     Assert.AreEqual("z_.rtf", f.lstFiles.SelectedItems(0).Text)
     Assert.AreEqual("x text", Shown())
+    Pressing("OK")
+    Pressing("OK")
+    f.btnRename.PerformClick()
+    Assert.IsTrue(File.Exists(Path.Combine(Dir, "Data/A/z_.rtf")))
+    Assert.AreEqual("Már létezik ez a fájl!", Said(3))
   End Sub
 
   <Test> Public Sub DeleteFile_DeletesItAndReselectsTheFolder()
@@ -160,6 +180,15 @@ Public Class JobTests
     Choosing(f.ColorDialog1, Color.Yellow)
     f.btnBackcolor.PerformClick()
     Assert.AreEqual(Color.Yellow.ToArgb(), f.RTB1.SelectionBackColor.ToArgb())
+    ' A selection of mixed fonts: the style buttons change nothing, nor does a cancelled font dialog.
+    f.RTB1.Select(0, 9)
+    For Each b As Button In {f.btnBold, f.btnItalic, f.btnUnderline, f.btnStrike}
+      b.PerformClick()
+    Next
+    Answer(Sub(d) d.CancelButton.PerformClick())
+    f.btnDialog.PerformClick()
+    f.RTB1.Select(5, 4)
+    Assert.AreEqual(f.RTB1.Font.Size, f.RTB1.SelectionFont.Size)
     ' Mono keeps no bullets or indents, so these only have to run.
     For Each b As Button In {f.btnFelsorol, f.btnBehuzas, f.btnBekezdes}
       b.PerformClick()
