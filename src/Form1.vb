@@ -894,14 +894,12 @@ Public Class Form1
     Try
       ' DragOver keeps the node under the pointer selected, so SelectedNode is the drop target
       ' here.
-      treeFiles.SelectedNode.Nodes.Add(DirectCast(DragNode.Clone(), TreeNode))
-
       sfil = System.Windows.Forms.Application.StartupPath & "\" & DragNode.FullPath
       eleje = IO.Path.GetFileName(sfil)
       dfil = System.Windows.Forms.Application.StartupPath & "\" & treeFiles.SelectedNode.FullPath & "\" & eleje
       ' Overwrite True merges into a same-named folder at the target.
       My.Computer.FileSystem.MoveDirectory(sfil, dfil, True)
-
+      treeFiles.SelectedNode.Nodes.Add(DirectCast(DragNode.Clone(), TreeNode))
 
       DragNode.Remove()
       treeFiles.SelectedNode.Expand()
