@@ -168,6 +168,8 @@ Public Class Form1
     mnuRename.Text = treeFiles.SelectedNode.Text & " mappa - átnevezése"
     Mn = treeFiles.SelectedNode.Text
     Label1.Text = treeFiles.SelectedNode.FullPath
+    ' No file of this folder is chosen yet, so Save has none to write to.
+    fn = ""
     Dim Fileinfo As New DirectoryInfo(mappa)
     Dim FileList As FileInfo
     Dim FiList As FileInfo()
@@ -574,6 +576,8 @@ Public Class Form1
     Return szó
   End Function
   Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
+    ' fn can still name a file of another folder or one already deleted, so a row has to be selected.
+    If lstFiles.SelectedItems.Count = 0 Then Exit Sub
     Microsoft.VisualBasic.FileIO.FileSystem.DeleteFile(fn, Microsoft.VisualBasic.FileIO.UIOption.AllDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin)
     ' Takes the last segment of the folder path, so Inform reselects this folder after the
     ' rebuild.
@@ -584,6 +588,7 @@ Public Class Form1
   End Sub
   Private Sub btnRename_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRename.Click
     ' Needs a selected row, or SelectedItems(0) raises.
+    If lstFiles.SelectedItems.Count = 0 Then Exit Sub
     Dim uj As String = InputBox("Kérem az új fájl nevet: ", "Átnevezés.", IO.Path.GetFileNameWithoutExtension(lstFiles.SelectedItems(0).Text))
     If uj <> "" Then
       uj = syntax(uj) & ".rtf"
@@ -603,6 +608,8 @@ Public Class Form1
       End If
     Next
     Me.fn = Application.StartupPath & "\" & mappa & "\" & uj
+    ' As in lstFiles_Click, a file that is not valid RTF is left unloaded.
+    On Error Resume Next
     RTB1.LoadFile(fn)
     Megjegyzés()
   End Sub

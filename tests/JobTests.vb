@@ -104,6 +104,11 @@ Public Class JobTests
     f.RTB1.Text = "saved text"
     f.btnSave.PerformClick()
     Assert.AreEqual("A fájl mentve!", f.lblInf.Text)
+    f.treeFiles.SelectedNode = Node("Data\B")
+    f.RTB1.Text = "other text"
+    Pressing("OK")
+    f.btnSave.PerformClick()
+    Assert.AreEqual("Fájlnév hiba!", Said(0))
     Using box As New RichTextBox
       box.LoadFile(Path.Combine(Dir, "Data/A/x.rtf"))
       Assert.AreEqual("saved text", box.Text.TrimEnd(CChar(vbLf)))
@@ -111,7 +116,10 @@ Public Class JobTests
   End Sub
 
   <Test> Public Sub RenameFile_RenamesReselectsAndReloadsIt()
+    File.WriteAllText(Path.Combine(Dir, "Data/B/bad.rtf"), "{\rtf1 \'zz}")
     Start()
+    f.treeFiles.SelectedNode = Node("Data\A")
+    f.btnRename.PerformClick()
     Open("Data\A", "x.rtf")
     Typing("z?")
     Pressing("OK")
@@ -125,10 +133,18 @@ Public Class JobTests
     f.btnRename.PerformClick()
     Assert.IsTrue(File.Exists(Path.Combine(Dir, "Data/A/z_.rtf")))
     Assert.AreEqual("Már létezik ez a fájl!", Said(3))
+    Open("Data\B", "bad.rtf")
+    Typing("bad2")
+    f.btnRename.PerformClick()
+    Assert.IsTrue(File.Exists(Path.Combine(Dir, "Data/B/bad2.rtf")))
   End Sub
 
   <Test> Public Sub DeleteFile_DeletesItAndReselectsTheFolder()
     Start()
+    Open("Data\A", "x.rtf")
+    f.treeFiles.SelectedNode = Node("Data\B")
+    f.btnDelete.PerformClick()
+    Assert.IsTrue(File.Exists(Path.Combine(Dir, "Data/A/x.rtf")))
     Open("Data\A", "x.rtf")
     f.btnDelete.PerformClick()
     Assert.IsFalse(File.Exists(Path.Combine(Dir, "Data/A/x.rtf")))
