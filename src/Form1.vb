@@ -922,7 +922,7 @@ Public Class Form1
   End Sub
   Private Sub treeFiles_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles treeFiles.DragEnter
     If e.Data.GetDataPresent("System.Windows.Forms.TreeNode") = True Then
-      If (e.KeyState And 8) = 8 Then
+      If (e.KeyState And CtrlMask) = CtrlMask Then
         e.Effect = DragDropEffects.Copy
       Else
         e.Effect = DragDropEffects.Move
