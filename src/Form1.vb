@@ -83,9 +83,8 @@ Public Class Form1
                               "Structure", "Sub", "SyncLock", "Then", "Throw", "To", "True", "TryCast", "Try", "TypeOf", "UInteger", "ULong", "UShort", "Using ", "When", "While", "Widening", "WithEvents", "With", _
                               "WriteOnly", "Xor"}
 
-    Dim strFile As String = Application.StartupPath & "\"
     ' Relative tree paths such as Data\Sub are resolved against this directory by DirectoryInfo.
-    IO.Directory.SetCurrentDirectory(strFile)
+    IO.Directory.SetCurrentDirectory(Application.StartupPath & "\")
     Feltöltés()
     mnuPluszMappa.Image = ImageList1.Images(2)
     mnuMinuszMappa.Image = ImageList1.Images(3)
@@ -330,10 +329,7 @@ Public Class Form1
     Try
       ' SelectionFont is Nothing when the selection mixes fonts. The Catch then opens the dialog
       ' with its previous font.
-      Dim F_name As String = RTB1.SelectionFont.Name
-      Dim F_size As Single = RTB1.SelectionFont.Size
-      Dim F_style As FontStyle = RTB1.SelectionFont.Style
-      FD1.Font = New Font(F_name, F_size, F_style)
+      FD1.Font = New Font(RTB1.SelectionFont.Name, RTB1.SelectionFont.Size, RTB1.SelectionFont.Style)
       FD1.Color = RTB1.SelectionColor
       FD1.ShowColor = True
       FD1.ShowDialog()
@@ -420,22 +416,12 @@ Public Class Form1
     End If
   End Sub
   Private Sub btnForecolor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnForecolor.Click
-    Dim Szín As Color
-    Dim result As DialogResult
-    result = ColorDialog1.ShowDialog()
-    If result = DialogResult.Cancel Then Exit Sub
-    Szín = ColorDialog1.Color
-    RTB1.SelectionColor = Szín
+    If ColorDialog1.ShowDialog() = DialogResult.Cancel Then Exit Sub
+    RTB1.SelectionColor = ColorDialog1.Color
   End Sub
   Private Sub btnBackcolor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBackcolor.Click
-
-    Dim Szín As Color
-    Dim result As DialogResult
-    result = ColorDialog1.ShowDialog()
-    If result = DialogResult.Cancel Then Exit Sub
-    Szín = ColorDialog1.Color
-    RTB1.SelectionBackColor = Szín
-
+    If ColorDialog1.ShowDialog() = DialogResult.Cancel Then Exit Sub
+    RTB1.SelectionBackColor = ColorDialog1.Color
   End Sub
   Private Sub btnLeft_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLeft.Click
     RTB1.SelectionAlignment = HorizontalAlignment.Left
@@ -493,9 +479,7 @@ Public Class Form1
   End Sub
   Private Sub btnBackColor1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBackColor1.Click
     ColorDialog1.Color = RTB1.BackColor
-    Dim result As DialogResult
-    result = ColorDialog1.ShowDialog()
-    If result = DialogResult.Cancel Then Exit Sub
+    If ColorDialog1.ShowDialog() = DialogResult.Cancel Then Exit Sub
     R = ColorDialog1.Color.R
     G = ColorDialog1.Color.G
     B = ColorDialog1.Color.B
@@ -504,9 +488,7 @@ Public Class Form1
     btnBackColor1.BackColor = ColorDialog1.Color
   End Sub
   Private Sub btn_selectALL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_selectALL.Click
-    Dim Length As Integer = RTB1.TextLength
-
-    Me.RTB1.Select(0, Length)
+    Me.RTB1.Select(0, RTB1.TextLength)
     RTB1_SelectionChanged(RTB1, EventArgs.Empty)
   End Sub
 
@@ -938,7 +920,7 @@ Public Class Form1
     ' Runs on every move and sets Copy, replacing whatever effect DragEnter chose.
     e.Effect = DragDropEffects.Copy
     Dim Clientpoint As System.Drawing.Point
-    Dim target As System.Windows.Forms.TreeView = (CType(sender, System.Windows.Forms.TreeView))
+    Dim target As System.Windows.Forms.TreeView = CType(sender, System.Windows.Forms.TreeView)
     Clientpoint = target.PointToClient(New Point(e.X, e.Y))
     DropNode = treeFiles.GetNodeAt(Clientpoint)
     treeFiles.SelectedNode = DropNode
