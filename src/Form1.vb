@@ -507,7 +507,6 @@ Public Class Form1
   End Sub
   Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNew.Click
     RTB1.Clear()
-    RTB1.Clear()
     Dim x As String = InputBox("Kérem az új fájl-nevet.", "Új fájl.", "")
     If x <> "" Then
       x = syntax(x)
