@@ -27,7 +27,7 @@ Public Class Form1
   ''' True while btnSyntax colors, so SelectionChanged ignores the selection moves.
   ''' </summary>
   Public most_szinez As Boolean = False
-  Public Version_1, Version_2 As Integer
+  Public OnlineVersion, LocalVersion As Integer
   Public DropNode As TreeNode
   Public DragNode As TreeNode
   Public IsDraging As Boolean
@@ -53,7 +53,7 @@ Public Class Form1
   End Sub
   Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     ' Every failing statement is skipped. With no ini.ini the reads fail and R, G, B stay 0, so
-    ' the editor starts black. A failed download leaves Version_1 at 0, so no notice shows.
+    ' the editor starts black. A failed download leaves OnlineVersion at 0, so no notice shows.
     On Error Resume Next
 
     Dim fs As New FileStream(Application.StartupPath & "\ini.ini", FileMode.Open, FileAccess.Read)
@@ -104,11 +104,11 @@ Public Class Form1
     "C:\Code_ver.txt")
 
     ' Val takes the leading number and ignores the rest; an unreadable file gives 0.
-    Version_2 = Val(My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\Code_ver.txt"))
-    Version_1 = Val(My.Computer.FileSystem.ReadAllText("C:\Code_ver.txt"))
+    LocalVersion = Val(My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\Code_ver.txt"))
+    OnlineVersion = Val(My.Computer.FileSystem.ReadAllText("C:\Code_ver.txt"))
 
     ' The notice shows only when the online number is strictly greater.
-    If Version_1 > Version_2 Then
+    If OnlineVersion > LocalVersion Then
       Form2.Show(Me)
     End If
   End Sub

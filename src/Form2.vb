@@ -6,7 +6,7 @@ Public Class Form2
 
   Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     Dim f As Form1 = CType(Owner, Form1)
-    lblVerzio.Text = "Jelenlegi verzió: " & f.Version_2 & "   Új verzió: " & f.Version_1
+    lblVerzio.Text = "Jelenlegi verzió: " & f.LocalVersion & "   Új verzió: " & f.OnlineVersion
   End Sub
   Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
     Me.Close()
