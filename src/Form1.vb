@@ -509,7 +509,7 @@ Public Class Form1
     RTB1.Clear()
     Dim x As String = InputBox("Kérem az új fájl-nevet.", "Új fájl.", "")
     If x <> "" Then
-      x = syntax(x)
+      x = FájlnévJavítás(x)
       If My.Computer.FileSystem.FileExists(Application.StartupPath & "\" & mappa & "\" & x & ".rtf") Then MsgBox("Már létezik ez a fájl!", MsgBoxStyle.Information, "Hiba!") : Exit Sub
       ' Takes the last segment of the folder path, e.g. "B" from Data\A\B, so Inform can reselect
       ' this folder.
@@ -539,7 +539,7 @@ Public Class Form1
   ''' Replaces each of \ / : * &lt; &gt; | ? and " with "_" in place, so the length never changes:
   ''' "a/b?c" becomes "a_b_c". An empty name passes through unchanged.
   ''' </summary>
-  Private Function syntax(ByVal szó As String) As String
+  Private Function FájlnévJavítás(ByVal szó As String) As String
     ' tiltott: /  \   :   *   ?   "   <   >   |
     Dim Ch As String
     Dim itt As Boolean = False
@@ -572,7 +572,7 @@ Public Class Form1
     If lstFiles.SelectedItems.Count = 0 Then Exit Sub
     Dim uj As String = InputBox("Kérem az új fájl nevet: ", "Átnevezés.", IO.Path.GetFileNameWithoutExtension(lstFiles.SelectedItems(0).Text))
     If uj <> "" Then
-      uj = syntax(uj) & ".rtf"
+      uj = FájlnévJavítás(uj) & ".rtf"
       ' RenameFile takes a bare name, not a path, and refuses one that the folder already holds.
       If My.Computer.FileSystem.FileExists(Application.StartupPath & "\" & mappa & "\" & uj) Then MsgBox("Már létezik ez a fájl!", MsgBoxStyle.Information, "Hiba!") : Exit Sub
       My.Computer.FileSystem.RenameFile(fn, uj)

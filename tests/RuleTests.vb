@@ -7,9 +7,9 @@ Public Class RuleTests
   <Test> Public Sub FileNames_ForbiddenCharactersBecomeUnderscoresAndAnEmptyNamePasses()
     Start()
     Pressing("OK")
-    Dim syntax As Reflection.MethodInfo = GetType(Form1).GetMethod("syntax", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
-    Assert.AreEqual("a_b_c_d_e_f_g_h_i_j", syntax.Invoke(f, {"a\b/c:d*e<f>g|h?i""j"}))
-    Assert.AreEqual("", syntax.Invoke(f, {""}))
+    Dim javítás As Reflection.MethodInfo = GetType(Form1).GetMethod("FájlnévJavítás", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+    Assert.AreEqual("a_b_c_d_e_f_g_h_i_j", javítás.Invoke(f, {"a\b/c:d*e<f>g|h?i""j"}))
+    Assert.AreEqual("", javítás.Invoke(f, {""}))
     Assert.AreEqual(1, Said.Count)
   End Sub
 
