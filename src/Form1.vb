@@ -169,15 +169,15 @@ Public Class Form1
     Label1.Text = treeFiles.SelectedNode.FullPath
     ' No file of this folder is chosen yet, so Save has none to write to.
     fn = ""
-    Dim Fileinfo As New DirectoryInfo(mappa)
-    Dim FileList As FileInfo
-    Dim FiList As FileInfo()
-    FiList = Fileinfo.GetFiles
+    Dim DirInfo As New DirectoryInfo(mappa)
+    Dim FileItem As FileInfo
+    Dim FileItems As FileInfo()
+    FileItems = DirInfo.GetFiles
 
     lstFiles.Items.Clear()
 
-    For Each FileList In FiList
-      lstFiles.Items.Add(FileList.Name, 2)
+    For Each FileItem In FileItems
+      lstFiles.Items.Add(FileItem.Name, 2)
     Next
     RTB1.Text = ""
     ClearBackColor()
@@ -507,21 +507,21 @@ Public Class Form1
   End Sub
   Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNew.Click
     RTB1.Clear()
-    Dim x As String = InputBox("Kérem az új fájl-nevet.", "Új fájl.", "")
-    If x <> "" Then
-      x = FájlnévJavítás(x)
-      If My.Computer.FileSystem.FileExists(Application.StartupPath & "\" & mappa & "\" & x & ".rtf") Then MsgBox("Már létezik ez a fájl!", MsgBoxStyle.Information, "Hiba!") : Exit Sub
+    Dim fájlnév As String = InputBox("Kérem az új fájl-nevet.", "Új fájl.", "")
+    If fájlnév <> "" Then
+      fájlnév = FájlnévJavítás(fájlnév)
+      If My.Computer.FileSystem.FileExists(Application.StartupPath & "\" & mappa & "\" & fájlnév & ".rtf") Then MsgBox("Már létezik ez a fájl!", MsgBoxStyle.Information, "Hiba!") : Exit Sub
       ' Takes the last segment of the folder path, e.g. "B" from Data\A\B, so Inform can reselect
       ' this folder.
       Mn = Microsoft.VisualBasic.Right(mappa, (mappa.Length - (mappa.LastIndexOf("\") + 1)))
-      fn = Application.StartupPath & "\" & mappa & "\" & x & ".rtf"
+      fn = Application.StartupPath & "\" & mappa & "\" & fájlnév & ".rtf"
       RTB1.SaveFile(fn)
       lblInf.Text = "A fájl létrehozva!"
       ' Inform rebuilds the tree and reselects folder Mn. Its AfterSelect relists the files and
       ' empties RTB1, so the row selection and blank lines have to come after it.
       Inform()
       For sor As Integer = 0 To lstFiles.Items.Count - 1
-        If lstFiles.Items(sor).Text = x & ".rtf" Then
+        If lstFiles.Items(sor).Text = fájlnév & ".rtf" Then
           lstFiles.Items(sor).Selected = True
           lstFiles.Items(sor).EnsureVisible()
           Exit For
@@ -704,19 +704,19 @@ Public Class Form1
     Next
     Br = False : start = 0
     Dim SOR_1 As String = ""
-    Dim R As Boolean = False
+    Dim RemSorvégen As Boolean = False
     For Valtoz As Integer = 1 To Szöveg.Length
       SOR = Mid(Szöveg, Valtoz, 4)
       SOR_1 = Mid(Szöveg, Valtoz, 1)
       If Br = False Then
-        If SOR = "Rem " Then start = Valtoz : Br = True : R = False
+        If SOR = "Rem " Then start = Valtoz : Br = True : RemSorvégen = False
         ' "Rem" directly followed by the line break has no space to replace, so only three
         ' characters are rewritten.
-        If SOR = "Rem" & vbLf Then start = Valtoz : Br = True : R = True '...Rem...
+        If SOR = "Rem" & vbLf Then start = Valtoz : Br = True : RemSorvégen = True '...Rem...
       End If
       If SOR_1 = vbLf And start <> 0 Then
         Betűk_száma = Valtoz - start
-        If R = True Then
+        If RemSorvégen = True Then
           RTB1.Select(start - 1, 3)
           ' The replacement has the same length, so positions read from Szöveg stay valid for the
           ' rest of the scan.
@@ -729,7 +729,7 @@ Public Class Form1
         RTB1.SelectionColor = Color.Green
         start = 0
         Br = False
-        R = False
+        RemSorvégen = False
       End If
     Next
 
@@ -877,14 +877,14 @@ Public Class Form1
 
   Private Sub treeFiles_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles treeFiles.DragDrop
     Dim sfil As String
-    Dim eleje As String
+    Dim mappanév As String
     Dim dfil As String
     Try
       ' DragOver keeps the node under the pointer selected, so SelectedNode is the drop target
       ' here.
       sfil = System.Windows.Forms.Application.StartupPath & "\" & DragNode.FullPath
-      eleje = IO.Path.GetFileName(sfil)
-      dfil = System.Windows.Forms.Application.StartupPath & "\" & treeFiles.SelectedNode.FullPath & "\" & eleje
+      mappanév = IO.Path.GetFileName(sfil)
+      dfil = System.Windows.Forms.Application.StartupPath & "\" & treeFiles.SelectedNode.FullPath & "\" & mappanév
       ' Overwrite True merges into a same-named folder at the target.
       My.Computer.FileSystem.MoveDirectory(sfil, dfil, True)
       treeFiles.SelectedNode.Nodes.Add(DirectCast(DragNode.Clone(), TreeNode))
