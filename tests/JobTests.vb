@@ -1,5 +1,5 @@
 ''' <summary>
-''' One test for each job in JOBS.md, in its order, through Form1's own controls and handlers.
+''' One test for each of the program's jobs, through Form1's own controls and handlers.
 ''' </summary>
 Public Class JobTests
   Inherits FormTest
